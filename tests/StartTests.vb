@@ -3,9 +3,10 @@ Public Class StartTests
     <Test>
     Sub ProgramOpensMainWindowWithItsMenus()
         Dim title As String = Nothing, menus As String() = Nothing
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.OfType(Of Form1)().FirstOrDefault()
+                               Dim f = Application.OpenForms.OfType(Of Form1)().FirstOrDefault(Function(o) Not before.Contains(o))
                                If f Is Nothing Then Return
                                t.Stop()
                                title = f.Text

@@ -1,0 +1,50 @@
+Imports System.Drawing
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class FormatTests
+    <Test>
+    Sub WordWrapTogglesWithItsCheckMark()
+        Dim f = Shown()
+        f.MnWordWrap.PerformClick()
+        Assert.AreEqual({False, False}, {f.RTB.WordWrap, f.MnWordWrap.Checked})
+        f.MnWordWrap.PerformClick()
+        Assert.AreEqual({True, True}, {f.RTB.WordWrap, f.MnWordWrap.Checked})
+        f.Close()
+    End Sub
+
+    <Test>
+    Sub FontAndColorChangeTheSelectionBackColorTheBox()
+        Dim f = Shown()
+        f.RTB.Text = "styled"
+        f.MnSelectAll.PerformClick()
+        f.FontDialog1.Font = New Font(FontFamily.GenericSerif, 20)
+        ClickAnswering(f.MnFont, Press("OK"))
+        Assert.AreEqual(20, f.RTB.SelectionFont.Size)
+        f.ColorDialog1.Color = Color.Red
+        ClickAnswering(f.MnColor, Press("OK"))
+        Assert.AreEqual(Color.Red.ToArgb(), f.RTB.SelectionColor.ToArgb())
+        f.ColorDialog1.Color = Color.Yellow
+        ClickAnswering(f.TBackcolor, Press("OK"))
+        Assert.AreEqual(Color.Yellow.ToArgb(), f.RTB.BackColor.ToArgb())
+        f.Close()
+    End Sub
+
+    <Test>
+    Sub StatusBarCountsCharactersAndLines()
+        Dim f = Shown()
+        f.RTB.SelectedText = "ab" & vbLf & "c"
+        Assert.AreEqual("Word Count : 4", f.Tcount.Text)
+        Assert.AreEqual("Lines Count : 2", f.TCountLines.Text)
+        f.Close()
+    End Sub
+
+    <Test>
+    Sub AboutShowsTheProgramName()
+        Dim f = Shown(), message = ""
+        ClickAnswering(f.MnAboutNotepad, Sub(d)
+                                             message = Said(d)
+                                             Press("OK").Invoke(d)
+                                         End Sub)
+        StringAssert.Contains("Vb.Net Notepad 1.0", message)
+        f.Close()
+    End Sub
+End Class
