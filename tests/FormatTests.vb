@@ -28,6 +28,28 @@ Public Class FormatTests
         f.Close()
     End Sub
 
+    ''' <summary>Speaks text from item with SPVOICE_WAV set and returns what was written, if anything.</summary>
+    Function Spoken(f As Form1, item As ToolStripItem, text As String) As Byte()
+        Dim wav = TempFile() & ".wav"
+        Environment.SetEnvironmentVariable("SPVOICE_WAV", wav)
+        f.RTB.Text = text
+        item.PerformClick()
+        Environment.SetEnvironmentVariable("SPVOICE_WAV", Nothing)
+        Return If(IO.File.Exists(wav), IO.File.ReadAllBytes(wav), {})
+    End Function
+
+    <Test>
+    Sub SpeakingWritesSpeechThatGrowsWithTheText()
+        Dim f = Shown()
+        Dim two = Spoken(f, f.MnSpeaking, "Hello there. This is a notepad.")
+        Dim more = Spoken(f, f.TSpeaking, "Hello there. This is a notepad. It reads the whole text aloud.")
+        Assert.AreEqual("RIFF", System.Text.Encoding.ASCII.GetString(two, 0, 4))
+        Assert.IsTrue(two.Skip(44).Any(Function(b) b <> 0), "speech, not silence")
+        Assert.Greater(more.Length, two.Length)
+        Assert.IsEmpty(Spoken(f, f.MnSpeaking, ""))
+        f.Close()
+    End Sub
+
     <Test>
     Sub StatusBarCountsCharactersAndLines()
         Dim f = Shown()
