@@ -99,6 +99,31 @@ Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Where the next printed page starts in RTB.Text.
+    ''' </summary>
+    Private printed As Integer
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' The page is laid out in points, since Mono draws printed text in points whatever the page
+        ' unit; MarginBounds is in hundredths of an inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim m As Rectangle = e.MarginBounds
+        Dim area As New RectangleF(m.X * 0.72F, m.Y * 0.72F, m.Width * 0.72F, m.Height * 0.72F)
+        ' Draws as many whole lines as fit, and asks for another page while text is left.
+        Dim rest As String = RTB.Text.Substring(printed)
+        Dim chars, lines As Integer
+        Dim format As New StringFormat(StringFormatFlags.LineLimit)
+        e.Graphics.MeasureString(rest, RTB.Font, area.Size, format, chars, lines)
+        e.Graphics.DrawString(rest, RTB.Font, Brushes.Black, area, format)
+        printed = printed + chars
+        e.HasMorePages = printed < RTB.Text.Length
+        If Not e.HasMorePages Then printed = 0
+    End Sub
+
+    Private Sub MnPageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnPageSetup.Click
+        PageSetupDialog1.ShowDialog()
+    End Sub
+
     Private Sub MnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnExit.Click
         Close()
     End Sub
