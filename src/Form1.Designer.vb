@@ -319,7 +319,9 @@ Partial Class Form1
         '
         'MnStatusBar
         '
+        Me.MnStatusBar.Checked = True
         Me.MnStatusBar.CheckOnClick = True
+        Me.MnStatusBar.CheckState = System.Windows.Forms.CheckState.Checked
         Me.MnStatusBar.Name = "MnStatusBar"
         Me.MnStatusBar.Size = New System.Drawing.Size(126, 22)
         Me.MnStatusBar.Text = "Status Bar"

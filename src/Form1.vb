@@ -178,7 +178,21 @@ Public Class Form1
     End Sub
 
     Private Sub MnReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnReplace.Click
+        ' Replaces every occurrence; an empty search text leaves the text as it is.
+        Dim what As String = InputBox("Find what ", "", "")
+        Dim by As String = InputBox("Replace with ", "", "")
+        RTB.Text = Replace(RTB.Text, what, by)
+    End Sub
 
+    Private Sub MnGoTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnGoTo.Click
+        Dim line As Integer
+        If Integer.TryParse(InputBox("Line number ", "", ""), line) AndAlso line >= 1 AndAlso line <= RTB.Lines.Count Then
+            RTB.SelectionStart = RTB.GetFirstCharIndexFromLine(line - 1)
+            RTB.SelectionLength = 0
+            RTB.ScrollToCaret()
+        Else
+            MessageBox.Show("line not found.")
+        End If
     End Sub
     Public Shared i As Integer
     Private Sub MnSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnSelectAll.Click
@@ -234,6 +248,14 @@ Public Class Form1
         Else
             StatusStrip1.Visible = False
         End If
+    End Sub
+
+    Private Sub MnViewHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnViewHelp.Click
+        MsgBox("File: New, Open, Save, Save As, Page Setup, Print, Exit" & ControlChars.NewLine & _
+               "Edit: Undo, Redo, Cut, Copy, Paste, Delete, Find, Find Next, Replace, Go to, Select All, Deselect All, Time/Date" & ControlChars.NewLine & _
+               "Format: Word Wrap, Font, Color, Back Color, Speaking (reads the text aloud)" & ControlChars.NewLine & _
+               "View: Status Bar (character and line counts)" & ControlChars.NewLine & _
+               "Help: View Help, About Notepad", MsgBoxStyle.Information, "Help")
     End Sub
 
     Private Sub MnAboutNotepad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnAboutNotepad.Click

@@ -40,17 +40,34 @@ Public Class EditTests
 
     <Test>
     Sub FindThenFindNextUntilNotFound()
-        Dim f = Shown(), message = ""
+        Dim f = Shown()
         f.RTB.Text = "ab ab"
         ClickAnswering(f.MnFind, Fill("ab"))
         Assert.AreEqual({0, 2}, {f.RTB.SelectionStart, f.RTB.SelectionLength})
         f.MnFindNext.PerformClick()
         Assert.AreEqual({3, 2}, {f.RTB.SelectionStart, f.RTB.SelectionLength})
-        ClickAnswering(f.MnFindNext, Sub(d)
-                                         message = Said(d)
-                                         Press("OK").Invoke(d)
-                                     End Sub)
-        StringAssert.Contains("string not found.", message)
+        StringAssert.Contains("string not found.", MessageAfter(f.MnFindNext))
+        f.Close()
+    End Sub
+
+    <Test>
+    Sub ReplaceChangesEveryOccurrenceButNotForAnEmptySearch()
+        Dim f = Shown()
+        f.RTB.Text = "a cat and a cat"
+        ClickAnswering(f.MnReplace, Fill("cat"), Fill("dog"))
+        Assert.AreEqual("a dog and a dog", f.RTB.Text)
+        ClickAnswering(f.MnReplace, Fill(""), Fill("x"))
+        Assert.AreEqual("a dog and a dog", f.RTB.Text)
+        f.Close()
+    End Sub
+
+    <Test>
+    Sub GoToMovesTheCaretOrSaysLineNotFound()
+        Dim f = Shown()
+        f.RTB.Text = "one" & vbLf & "two" & vbLf & "three"
+        ClickAnswering(f.MnGoTo, Fill("3"))
+        Assert.AreEqual({8, 0}, {f.RTB.SelectionStart, f.RTB.SelectionLength})
+        StringAssert.Contains("line not found.", MessageAfter(f.MnGoTo, Fill("4")))
         f.Close()
     End Sub
 

@@ -49,6 +49,16 @@ Friend Module Ui
         Return String.Join("|", d.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) fi.GetValue(d)))
     End Function
 
+    ''' <summary>Clicks item, answers its dialogs, and returns what the message box that follows says, closing it.</summary>
+    Function MessageAfter(item As ToolStripItem, ParamArray answers() As Action(Of Form)) As String
+        Dim message = ""
+        ClickAnswering(item, answers.Concat({Sub(d As Form)
+                                                 message = Said(d)
+                                                 Press("OK").Invoke(d)
+                                             End Sub}).ToArray())
+        Return message
+    End Function
+
     Function TempFile() As String
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
     End Function

@@ -1,6 +1,6 @@
 Imports System.Drawing
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class FormatTests
+Public Class FormatViewHelpTests
     <Test>
     Sub WordWrapTogglesWithItsCheckMark()
         Dim f = Shown()
@@ -60,13 +60,26 @@ Public Class FormatTests
     End Sub
 
     <Test>
+    Sub StatusBarHidesThenShowsWithItsCheckMark()
+        Dim f = Shown()
+        f.MnStatusBar.PerformClick()
+        Assert.AreEqual({False, False}, {f.StatusStrip1.Visible, f.MnStatusBar.Checked})
+        f.MnStatusBar.PerformClick()
+        Assert.AreEqual({True, True}, {f.StatusStrip1.Visible, f.MnStatusBar.Checked})
+        f.Close()
+    End Sub
+
+    <Test>
+    Sub ViewHelpSaysWhatEachMenuOffers()
+        Dim f = Shown()
+        StringAssert.Contains("Format: Word Wrap", MessageAfter(f.MnViewHelp))
+        f.Close()
+    End Sub
+
+    <Test>
     Sub AboutShowsTheProgramName()
-        Dim f = Shown(), message = ""
-        ClickAnswering(f.MnAboutNotepad, Sub(d)
-                                             message = Said(d)
-                                             Press("OK").Invoke(d)
-                                         End Sub)
-        StringAssert.Contains("Vb.Net Notepad 1.0", message)
+        Dim f = Shown()
+        StringAssert.Contains("Vb.Net Notepad 1.0", MessageAfter(f.MnAboutNotepad))
         f.Close()
     End Sub
 End Class
