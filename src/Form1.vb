@@ -60,14 +60,16 @@ Public Class Form1
     Private Sub MnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnNew.Click
         Dim x As Integer
         x = MessageBox.Show("Save", "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-        ' Yes saves and clears, No discards and clears, and Cancel leaves text and fname
-        ' unchanged.
+        ' Yes saves and clears, No discards and clears, and Cancel, or cancelling the save,
+        ' leaves text and fname unchanged.
         If x = DialogResult.Yes Then
 
             If fname = "" Then
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     fname = SaveFileDialog1.FileName
                     new_f()
+                Else
+                    Exit Sub
                 End If
             Else
 
@@ -78,8 +80,10 @@ Public Class Form1
         ElseIf x = DialogResult.No Then
             Dim fr As StreamReader
             If fname <> "" Then
-                fr = New StreamReader(fname)
-                fr.Close()
+                If File.Exists(fname) Then
+                    fr = New StreamReader(fname)
+                    fr.Close()
+                End If
                 fname = ""
             End If
             RTB.Text = ""

@@ -5,6 +5,8 @@ Public Class FileTests
     Sub NewYesSavesToTheChosenFileAndClears()
         Dim f = Shown(), p = TempFile()
         f.RTB.Text = "draft"
+        ClickAnswering(f.MnNew, Press("Yes"), Press("Cancel"))
+        Assert.AreEqual("draft", f.RTB.Text)
         ClickAnswering(f.MnNew, Press("Yes"), Fill(p))
         Assert.AreEqual("draft", File.ReadAllText(p))
         Assert.AreEqual("", f.RTB.Text)
@@ -13,8 +15,10 @@ Public Class FileTests
 
     <Test>
     Sub NewNoClearsAndCancelKeeps()
-        Dim f = Shown()
+        Dim f = Shown(), p = TempFile()
         f.RTB.Text = "draft"
+        ClickAnswering(f.MnSave, Fill(p))
+        File.Delete(p)
         ClickAnswering(f.MnNew, Press("Cancel"))
         Assert.AreEqual("draft", f.RTB.Text)
         ClickAnswering(f.MnNew, Press("No"))
