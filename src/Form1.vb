@@ -156,26 +156,26 @@ Public Class Form1
         ' Clears the whole text, not just the selection.
         RTB.Text = ""
     End Sub
-    Public Shared x1, y1, z1 As String
-    Public Shared m, n As Integer
+    Public Shared findText, searchedText, piece As String
+    Public Shared findLength, textLength As Integer
     Private len As Integer
 
     Private Sub MnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnFind.Click
-        y1 = RTB.Text
-        x1 = InputBox("Find what ", "", "")
-        m = x1.Length
-        n = y1.Length
+        searchedText = RTB.Text
+        findText = InputBox("Find what ", "", "")
+        findLength = findText.Length
+        textLength = searchedText.Length
         ' len is kept for Find Next. When the search text is longer than the document it is 0 or
         ' less, and the loop never runs.
-        len = n - m + 1
+        len = textLength - findLength + 1
         ' i here is the shared field, not a local, so it is left at the match index for Find Next,
-        ' or at len when nothing matches. Example: text "abcab", search "ab" gives m=2, n=5,
-        ' len=4; the scan tries indices 0 to 3 and leaves i=0.
+        ' or at len when nothing matches. Example: text "abcab", search "ab" gives findLength=2,
+        ' textLength=5, len=4; the scan tries indices 0 to 3 and leaves i=0.
         For i = 0 To len - 1
-            z1 = y1.Substring(i, m)
-            If z1 = x1 Then
+            piece = searchedText.Substring(i, findLength)
+            If piece = findText Then
                 RTB.SelectionStart = i
-                RTB.SelectionLength = m
+                RTB.SelectionLength = findLength
                 Exit Sub
             End If
         Next
@@ -294,10 +294,10 @@ Public Class Form1
             ' If this scan ends without a match, no message is shown and i stays at len, so the
             ' next call reports not found.
             While i < len
-                z1 = y1.Substring(i, m)
-                If z1 = x1 Then
+                piece = searchedText.Substring(i, findLength)
+                If piece = findText Then
                     RTB.SelectionStart = i
-                    RTB.SelectionLength = m
+                    RTB.SelectionLength = findLength
                     Exit Sub
                 End If
                 i = i + 1
