@@ -58,11 +58,11 @@ Public Class Form1
     End Sub
 
     Private Sub MnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnNew.Click
-        Dim x As Integer
-        x = MessageBox.Show("Save", "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+        Dim answer As Integer
+        answer = MessageBox.Show("Save", "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
         ' Yes saves and clears, No discards and clears, and Cancel, or cancelling the save,
         ' leaves text and fname unchanged.
-        If x = DialogResult.Yes Then
+        If answer = DialogResult.Yes Then
 
             If fname = "" Then
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -77,7 +77,7 @@ Public Class Form1
             End If
             fname = ""
             RTB.Text = ""
-        ElseIf x = DialogResult.No Then
+        ElseIf answer = DialogResult.No Then
             Dim fr As StreamReader
             If fname <> "" Then
                 If File.Exists(fname) Then
@@ -227,8 +227,8 @@ Public Class Form1
     Private Sub MnSpeaking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnSpeaking.Click
         ' Late-bound SAPI voice created on each click. Speak without flags runs synchronously, so
         ' the form waits until reading ends.
-        Dim s As Object = CreateObject("sapi.spvoice")
-        With s
+        Dim voice As Object = CreateObject("sapi.spvoice")
+        With voice
             .speak(RTB.Text)
         End With
     End Sub
@@ -305,11 +305,11 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub TNew_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TNew.Click
+    Private Sub TNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TNew.Click
         MnNew_Click(sender, e)
     End Sub
 
-    Private Sub TOpen_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TOpen.Click
+    Private Sub TOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TOpen.Click
         MnOpen_Click(sender, e)
     End Sub
 
